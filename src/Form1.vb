@@ -7,6 +7,7 @@ Public Class Form1
     Dim strGLOBAL_RightAdLink As String
 
     Dim strCompanyName As String
+    Dim strProgramDataFolder As String
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
@@ -188,6 +189,10 @@ Public Class Form1
         Loop Until intLen = -1
         GetStringOccurences = intCnt
     End Function
+
+    Private Sub KillApp()
+        End
+    End Sub
 
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         SaveSettings()
