@@ -122,11 +122,13 @@ Public Class Form1
     End Sub
 
     Private Sub SaveSettings()
-
+        File.WriteAllText(strProgramDataFolder & "\Keyword.txt", txtKeyword.Text)
+        File.WriteAllText(strProgramDataFolder & "\Text.txt", txtText.Text)
     End Sub
 
     Private Sub RestoreSettings()
-
+        If File.Exists(strProgramDataFolder & "\Keyword.txt") Then txtKeyword.Text = File.ReadAllText(strProgramDataFolder & "\Keyword.txt")
+        If File.Exists(strProgramDataFolder & "\Text.txt") Then txtText.Text = File.ReadAllText(strProgramDataFolder & "\Text.txt")
     End Sub
 
     Private Sub btnCalculate_Click(sender As Object, e As EventArgs) Handles btnCalculate.Click
