@@ -147,8 +147,9 @@ Public Class Form1
         SaveSettings()
 
         Try
-            ' Each line break becomes a space so that words on separate lines are not joined.
-            Dim strText As String = Replace(txtText.Text.Trim, Chr(13) & Chr(10), " ").Trim
+            ' Each line break (CR LF, or LF alone as Mono's TextBox types it) becomes a space so that
+            ' words on separate lines are not joined.
+            Dim strText As String = Replace(Replace(txtText.Text.Trim, Chr(13) & Chr(10), " "), Chr(10), " ").Trim
 
             Dim intOccurence As Integer = GetStringOccurences(strText, txtKeyword.Text.Trim)
 
