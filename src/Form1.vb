@@ -153,22 +153,22 @@ Public Class Form1
 
             Dim intOccurence As Integer = GetStringOccurences(strText, txtKeyword.Text.Trim)
 
-            Dim arrTotalWordCount As Integer = 0
+            Dim intTotalWordCount As Integer = 0
             ' Only spaces split words, so double spaces leave empty pieces that the length test
             ' skips. "a  b" counts as 2 words. Tabs do not split.
             For i As Integer = 0 To strText.Split(" ").Length - 1
                 If Len(strText.Split(" ")(i).Trim) > 0 Then
-                    arrTotalWordCount += 1
+                    intTotalWordCount += 1
                 End If
             Next
 
             ' The word count is at least 1 here, because the text passed the empty check above.
             ' Example: 3 hits in 40 words gives 7.5%.
-            Dim decDensity As Decimal = Math.Round(intOccurence / arrTotalWordCount * 100, 1)
+            Dim decDensity As Decimal = Math.Round(intOccurence / intTotalWordCount * 100, 1)
 
             lblKeywordDensity.Text = decDensity & "%"
             lblKeywordOccurrence.Text = intOccurence
-            lblTotalWordCount.Text = arrTotalWordCount
+            lblTotalWordCount.Text = intTotalWordCount
 
 
         Catch ex As Exception
@@ -177,19 +177,19 @@ Public Class Form1
     End Sub
 
     Public Function GetStringOccurences(ByVal sInputStr As String, ByVal sSrchString As String) As Integer
-        Dim intLen As Integer
+        Dim intPosition As Integer
         Dim intCnt As Integer
         Do
             ' Matching ignores case and counts any substring, not whole words, without overlap:
             ' "cat" counts once in "category", and "aa" in "aaaa" counts 2. The search string must
             ' not be empty, because an empty string is found at every index and the loop would
             ' never end.
-            intLen = LCase(sInputStr).IndexOf(LCase(sSrchString), intLen)
-            If intLen <> -1 Then
+            intPosition = LCase(sInputStr).IndexOf(LCase(sSrchString), intPosition)
+            If intPosition <> -1 Then
                 intCnt = intCnt + 1
-                intLen += sSrchString.Length
+                intPosition += sSrchString.Length
             End If
-        Loop Until intLen = -1
+        Loop Until intPosition = -1
         GetStringOccurences = intCnt
     End Function
 
