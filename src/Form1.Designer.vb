@@ -26,7 +26,7 @@ Partial Class Form1
         Me.btnCalculate = New System.Windows.Forms.Button()
         Me.txtKeyword = New System.Windows.Forms.TextBox()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
-        Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -46,7 +46,7 @@ Partial Class Form1
         Me.lblKeywordDensity = New System.Windows.Forms.Label()
         Me.txtText = New System.Windows.Forms.TextBox()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.lblMainFolder = New System.Windows.Forms.Label()
+        Me.lblKeyword = New System.Windows.Forms.Label()
         Me.MenuStrip1.SuspendLayout()
         CType(Me.picBottomAd, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picRightAd, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -76,7 +76,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OptionsToolStripMenuItem, Me.HelpToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Padding = New System.Windows.Forms.Padding(7, 2, 0, 2)
@@ -84,12 +84,12 @@ Partial Class Form1
         Me.MenuStrip1.TabIndex = 413
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'OptionsToolStripMenuItem
+        'FileToolStripMenuItem
         '
-        Me.OptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitToolStripMenuItem})
-        Me.OptionsToolStripMenuItem.Name = "OptionsToolStripMenuItem"
-        Me.OptionsToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
-        Me.OptionsToolStripMenuItem.Text = "File"
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
+        Me.FileToolStripMenuItem.Text = "File"
         '
         'ExitToolStripMenuItem
         '
@@ -145,7 +145,7 @@ Partial Class Form1
         Me.pnlMain.Controls.Add(Me.Label4)
         Me.pnlMain.Controls.Add(Me.btnCalculate)
         Me.pnlMain.Controls.Add(Me.txtKeyword)
-        Me.pnlMain.Controls.Add(Me.lblMainFolder)
+        Me.pnlMain.Controls.Add(Me.lblKeyword)
         Me.pnlMain.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.pnlMain.Location = New System.Drawing.Point(181, 34)
         Me.pnlMain.Name = "pnlMain"
@@ -242,14 +242,14 @@ Partial Class Form1
         Me.Label4.TabIndex = 19
         Me.Label4.Text = "Paste Text:"
         '
-        'lblMainFolder
+        'lblKeyword
         '
-        Me.lblMainFolder.AutoSize = True
-        Me.lblMainFolder.Location = New System.Drawing.Point(46, 32)
-        Me.lblMainFolder.Name = "lblMainFolder"
-        Me.lblMainFolder.Size = New System.Drawing.Size(108, 17)
-        Me.lblMainFolder.TabIndex = 11
-        Me.lblMainFolder.Text = "Enter Keyword:"
+        Me.lblKeyword.AutoSize = True
+        Me.lblKeyword.Location = New System.Drawing.Point(46, 32)
+        Me.lblKeyword.Name = "lblKeyword"
+        Me.lblKeyword.Size = New System.Drawing.Size(108, 17)
+        Me.lblKeyword.TabIndex = 11
+        Me.lblKeyword.Text = "Enter Keyword:"
         '
         'Form1
         '
@@ -286,7 +286,7 @@ Partial Class Form1
     Friend WithEvents btnCalculate As System.Windows.Forms.Button
     Friend WithEvents txtKeyword As System.Windows.Forms.TextBox
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
@@ -300,7 +300,7 @@ Partial Class Form1
     Friend WithEvents GroupBox1 As GroupBox
     Friend WithEvents txtText As TextBox
     Friend WithEvents Label4 As Label
-    Friend WithEvents lblMainFolder As Label
+    Friend WithEvents lblKeyword As Label
     Friend WithEvents Label11 As Label
     Friend WithEvents Label1 As Label
     Friend WithEvents lblKeywordOccurrence As Label
